@@ -213,6 +213,10 @@ Public Class frmIndex
         sw.WriteLine("")
         sw.Write("level-name=" & Trim(cmbWorldName.Text))
         sw.WriteLine("")
+        sw.Write("gamemode=" & GameModeInt.ToString)
+        sw.WriteLine("")
+        sw.Write("difficulty=" & DifficultyInt.ToString)
+        sw.WriteLine("")
         sw.Write("allow-nether=" & cbxAllowNether.Checked.ToString)
         sw.WriteLine("")
         sw.Write("view-distance=" & Trim(nudVeiwDistance.Value.ToString))
@@ -304,7 +308,7 @@ Public Class frmIndex
         End If
         Dim WLsb As New StringBuilder
         For Each whitelistPlayer In lstWhiteList.Items
-            WLsb.AppendFormat("{0} {1}", whitelistPlayer, Environment.NewLine)
+            WLsb.AppendFormat("{0}{1}", whitelistPlayer, Environment.NewLine)
             Dim sw As New StreamWriter(WhiteList)
             sw.Write(WLsb.ToString())
             sw.WriteLine()
@@ -323,7 +327,7 @@ Public Class frmIndex
         End If
         Dim BPsb As New StringBuilder
         For Each bannedPlayer In lstBannedPlayers.Items
-            BPsb.AppendFormat("{0} {1}", bannedPlayer, Environment.NewLine)
+            BPsb.AppendFormat("{0}{1}", bannedPlayer, Environment.NewLine)
             Dim sw As New StreamWriter(BannedPlayers)
             sw.Write(BPsb.ToString())
             sw.WriteLine()
@@ -342,7 +346,7 @@ Public Class frmIndex
         End If
         Dim BIsb As New StringBuilder
         For Each bannedIp In lstBannedIps.Items
-            BIsb.AppendFormat("{0} {1}", bannedIp, Environment.NewLine)
+            BIsb.AppendFormat("{0}{1}", bannedIp, Environment.NewLine)
             Dim sw As New StreamWriter(BannedIps)
             sw.Write(BIsb.ToString())
             sw.WriteLine()
@@ -361,7 +365,7 @@ Public Class frmIndex
         End If
         Dim OpSb As New StringBuilder
         For Each op In lstOps.Items
-            OpSb.AppendFormat("{0} {1}", op, Environment.NewLine)
+            OpSb.AppendFormat("{0}{1}", op, Environment.NewLine)
             Dim sw As New StreamWriter(Ops)
             sw.Write(OpSb.ToString())
             sw.WriteLine()
@@ -726,7 +730,7 @@ Public Class frmIndex
     Private Sub nudAllocatedRam_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudAllocatedRam.ValueChanged
         nudAllocatedRam.Maximum = (My.Computer.Info.AvailablePhysicalMemory / 1024 ^ 2) - 50
     End Sub
-    Private Sub msiCheckForUpdates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub msiCheckForUpdates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles msiCheckForUpdates.Click
         CheckForUpdates(False)
     End Sub
     Private Sub msiRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles msiRefresh.Click

@@ -23,4 +23,14 @@ Public Module Harness
     Public Function Find(Of T As Control)(ByVal Form As Form, ByVal Name As String) As T
         Return CType(Form.Controls.Find(Name, True)(0), T)
     End Function
+
+    Public Sub Click(ByVal Form As Form, ByVal Name As String)
+        Find(Of Button)(Form, Name).PerformClick()
+    End Sub
+
+    ' The items of a list or combo box, as text.
+    Public Function Items(ByVal Form As Form, ByVal Name As String) As String()
+        Dim List As Object = Form.Controls.Find(Name, True)(0)
+        Return CType(List.Items, IEnumerable).Cast(Of Object).Select(Function(Item) Item.ToString).ToArray()
+    End Function
 End Module
