@@ -461,6 +461,7 @@ Public Class frmIndex
 
             ' Finally, read the entire response.  
             UpdatedVersion = reader.ReadToEnd()
+            response.Close()
         Catch ex As WebException
             If Not Startup Then MsgBox("Could not check for updates")
             Exit Sub
