@@ -35,10 +35,11 @@ Public Class SettingsTests
         Index.msiSave.PerformClick()
         Index.msiSave.PerformClick()
 
-        Index = StartIndex(Folder, Reset:=False)
+        Index = StartIndex(Folder, Fresh:=False)
 
         Assert.Equal({"10.0.0.1"}, Items(Index, "cmbServerIp"))
         Assert.Equal({"42"}, Items(Index, "cmbLevelSeed"))
+        Assert.Equal("Jar", Find(Of ComboBox)(Index, "cmbServerType").Text)
     End Sub
 
     <Fact>

@@ -12,6 +12,13 @@ Namespace My
             End Get
         End Property
 
+        ' Mono saves a setting that still holds its default as empty: give each its value before a save.
+        Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each Value As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
+                Value.PropertyValue = Value.PropertyValue
+            Next
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("False")> _
         Public Property scbxLaunchServerAutomatically() As Boolean
             Get
