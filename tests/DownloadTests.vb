@@ -8,9 +8,7 @@ Public Class DownloadTests
         Dim Index As ServerCrafter.frmIndex = StartIndex(Folder)
         Dim Served As String = IO.Path.Combine(Site, "ci.bukkit.org", "job", "dev-CraftBukkit", "lastSuccessfulBuild", "artifact", "target", "craftbukkit-1.0.0-SNAPSHOT.jar")
         IO.File.WriteAllBytes(Served, Enumerable.Range(0, 100000).Select(Function(Number) CByte(Number Mod 251)).ToArray())
-        Dim BatchFile As String = IO.Path.Combine(Folder, "runbbukkitbatchserver.bat")
-        IO.File.WriteAllText(BatchFile, "")
-        Process.Start("chmod", "+x """ & BatchFile & """").WaitForExit()
+        Dim BatchFile As String = NewBatchFile(Folder, "runbbukkitbatchserver.bat")
         Find(Of ComboBox)(Index, "cmbServerType").Text = "Bukkit"
         Index.cbxLaunchServerAutomatically.Checked = True
         Dim Downloader As ServerCrafter.frmDownloader = ServerCrafter.My.Forms.frmDownloader

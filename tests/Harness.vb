@@ -21,6 +21,14 @@ Public Module Harness
         Return Folder
     End Function
 
+    ' An empty batch file with its run bit: under Mono a batch file starts only with it, where Windows' shell needs none.
+    Public Function NewBatchFile(ByVal Folder As String, ByVal Name As String) As String
+        Dim BatchFile As String = IO.Path.Combine(Folder, Name)
+        IO.File.WriteAllText(BatchFile, "")
+        Process.Start("chmod", "+x """ & BatchFile & """").WaitForExit()
+        Return BatchFile
+    End Function
+
     ' Starts the program's main form on the given server folder, with the game's saves under a folder of its own,
     ' and with no saved settings unless Fresh is False.
     Public Function StartIndex(ByVal ServerFolder As String, Optional ByVal Fresh As Boolean = True) As ServerCrafter.frmIndex
@@ -72,7 +80,7 @@ Public Module Harness
 
     ' The items of a list or combo box, as text.
     Public Function Items(ByVal Form As Form, ByVal Name As String) As String()
-        Dim List As Object = Form.Controls.Find(Name, True)(0)
+        Dim List As Object = Find(Of Control)(Form, Name)
         Return CType(List.Items, IEnumerable).Cast(Of Object).Select(Function(Item) Item.ToString).ToArray()
     End Function
 End Module

@@ -90,10 +90,8 @@ Public Class SettingsTests
     Public Sub RunWritesAndStartsTheBatchFileOfAnExistingServer()
         Dim Folder As String = NewFolder()
         IO.File.WriteAllText(IO.Path.Combine(Folder, "Minecraft_Server.jar"), "")
-        ' Windows' shell starts a .bat; under Mono its run bit lets it start, and its access time tells that it was read to start.
-        Dim BatchFile As String = IO.Path.Combine(Folder, "runbjarbatch.bat")
-        IO.File.WriteAllText(BatchFile, "")
-        Process.Start("chmod", "+x """ & BatchFile & """").WaitForExit()
+        ' The batch file's access time tells that it was read to start.
+        Dim BatchFile As String = NewBatchFile(Folder, "runbjarbatch.bat")
         IO.File.SetLastAccessTimeUtc(BatchFile, New Date(2000, 1, 1))
         Dim Index As ServerCrafter.frmIndex = StartIndex(Folder)
         Find(Of ComboBox)(Index, "cmbServerType").Text = "Jar"

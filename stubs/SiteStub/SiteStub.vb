@@ -19,8 +19,9 @@ Public Module SiteStub
                     Do Until String.IsNullOrEmpty(Reader.ReadLine())
                     Loop
                     Dim FilePath As String = IO.Path.Combine(Folder, Url.Host, Uri.UnescapeDataString(Url.AbsolutePath.TrimStart("/"c)))
-                    Dim Body As Byte() = If(IO.File.Exists(FilePath), IO.File.ReadAllBytes(FilePath), New Byte() {})
-                    Dim Head As Byte() = Text.Encoding.ASCII.GetBytes(If(IO.File.Exists(FilePath), "HTTP/1.1 200 OK", "HTTP/1.1 404 Not Found") & vbCrLf &
+                    Dim Found As Boolean = IO.File.Exists(FilePath)
+                    Dim Body As Byte() = If(Found, IO.File.ReadAllBytes(FilePath), New Byte() {})
+                    Dim Head As Byte() = Text.Encoding.ASCII.GetBytes(If(Found, "HTTP/1.1 200 OK", "HTTP/1.1 404 Not Found") & vbCrLf &
                         "Content-Length: " & Body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
                     Stream.Write(Head, 0, Head.Length)
                     Stream.Write(Body, 0, Body.Length)
