@@ -54,8 +54,8 @@ Public Class frmIndex
         End If
     End Sub
     Private Sub frmIndex_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        CheckForUpdates(True)
         LoadSettings()
+        CheckForUpdates(True)
         CheckedChanged()
         UpdateWorldNames()
         UpdatePlayerSettings()
@@ -375,11 +375,15 @@ Public Class frmIndex
 
     End Sub
     Private Sub SaveSettings() Handles MyBase.FormClosed, msiSave.Click
-        If My.Settings.scmbServerIp Is Nothing Then My.Settings.scmbServerIp = New StringCollection
+        'Mono raises no TextChanged for a DropDownList, so their bindings never write these choices
+        My.Settings.sServerType = cmbServerType.Text
+        My.Settings.sGameMode = cmbGameMode.Text
+        My.Settings.sDifficulty = cmbDifficulty.Text
+        My.Settings.scmbServerIp = New StringCollection
         For Each ServerIp In cmbServerIp.Items
             My.Settings.scmbServerIp.Add(CStr(ServerIp))
         Next
-        If My.Settings.scmbLevelSeed Is Nothing Then My.Settings.scmbLevelSeed = New StringCollection
+        My.Settings.scmbLevelSeed = New StringCollection
         For Each LevelSeed In cmbLevelSeed.Items
             My.Settings.scmbLevelSeed.Add(CStr(LevelSeed))
         Next

@@ -28,18 +28,29 @@ Public Class SettingsTests
     Public Sub SaveKeepsTheListsForTheNextStartWithoutRepeats()
         Dim Folder As String = NewFolder()
         Dim Index As ServerCrafter.frmIndex = StartIndex(Folder)
-        Find(Of ComboBox)(Index, "cmbServerIp").Text = "10.0.0.1"
-        Click(Index, "btnServerIpAdd")
+        Dim Choices As New Dictionary(Of String, String) From {{"cmbServerType", "Bukkit"}, {"cmbGameMode", "Creative"}, {"cmbDifficulty", "Hard"}}
+        For Each Choice As KeyValuePair(Of String, String) In Choices
+            Find(Of ComboBox)(Index, Choice.Key).SelectedItem = Choice.Value
+        Next
+        For Each Typed As String In {"10.0.0.1", "10.0.0.2"}
+            Find(Of ComboBox)(Index, "cmbServerIp").Text = Typed
+            Click(Index, "btnServerIpAdd")
+        Next
         Find(Of ComboBox)(Index, "cmbLevelSeed").Text = "42"
         Click(Index, "btnLevelSeedAdd")
         Index.msiSave.PerformClick()
-        Index.msiSave.PerformClick()
+        Find(Of ComboBox)(Index, "cmbServerIp").Text = "10.0.0.2"
+        Click(Index, "btnServerIpRemove")
+        Index.msiClose.PerformClick()
 
         Index = StartIndex(Folder, Fresh:=False)
 
         Assert.Equal({"10.0.0.1"}, Items(Index, "cmbServerIp"))
         Assert.Equal({"42"}, Items(Index, "cmbLevelSeed"))
-        Assert.Equal("Jar", Find(Of ComboBox)(Index, "cmbServerType").Text)
+        Assert.Equal({"42"}, ServerCrafter.My.Settings.scmbLevelSeed.Cast(Of String))
+        For Each Choice As KeyValuePair(Of String, String) In Choices
+            Assert.Equal(Choice.Value, Find(Of ComboBox)(Index, Choice.Key).Text)
+        Next
     End Sub
 
     <Fact>
