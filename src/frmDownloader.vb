@@ -9,26 +9,26 @@ Public Class frmDownloader
         txtURL.Text = frmIndex.URL
         txtDownloadTo.Text = frmIndex.Filename
 
-        ' This delete sits outside the Try, so its exceptions are not caught here.
-        If IO.File.Exists(txtDownloadTo.Text) Then
-            IO.File.Delete(txtDownloadTo.Text)
-        End If
-
         Try
+            If IO.File.Exists(txtDownloadTo.Text) Then
+                IO.File.Delete(txtDownloadTo.Text)
+            End If
+
             _Downloader = New WebFileDownloader
 
             _Downloader.DownloadFileWithProgress(txtURL.Text, txtDownloadTo.Text)
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message)
+            frmIndex.frmDownloaderClosed = True
+            Me.Close()
         End Try
     End Sub
 
     Private Sub _Downloader_FileDownloadSizeObtained(ByVal iFileSize As Long) _
     Handles _Downloader.FileDownloadSizeObtained
         Me.ProgBar.Value = 0
-        ' Sizes above Int32.MaxValue (2,147,483,647 bytes) make Convert.ToInt32 throw
-        ' OverflowException.
-        Me.ProgBar.Maximum = Convert.ToInt32(iFileSize)
+        ' An unknown size (-1) or one above Int32.MaxValue is kept within the bar's range.
+        Me.ProgBar.Maximum = Convert.ToInt32(Math.Min(Math.Max(iFileSize, 0), Integer.MaxValue))
     End Sub
 
     Private Sub _Downloader_FileDownloadComplete() Handles _Downloader.FileDownloadComplete
@@ -41,13 +41,15 @@ Public Class frmDownloader
     Private Sub _Downloader_FileDownloadFailed(ByVal ex As System.Exception) _
     Handles _Downloader.FileDownloadFailed
         MessageBox.Show("An error has occurred during download: " & ex.Message)
+        frmIndex.frmDownloaderClosed = True
+        Me.Close()
     End Sub
 
     Private Sub _Downloader_AmountDownloadedChanged(ByVal iNewProgress As Long) _
     Handles _Downloader.AmountDownloadedChanged
         ' Value must stay within 0..Maximum or the ProgressBar throws, so Maximum must be set from
         ' the file size first.
-        Me.ProgBar.Value = Convert.ToInt32(iNewProgress)
+        Me.ProgBar.Value = Convert.ToInt32(Math.Min(iNewProgress, Me.ProgBar.Maximum))
         Me.lblProgress.Text = WebFileDownloader.FormatFileSize(iNewProgress) & _
             " of " & WebFileDownloader.FormatFileSize(Me.ProgBar.Maximum) & " downloaded"
 

@@ -24,7 +24,7 @@ Public Class DownloadTests
     End Sub
 
     <Fact>
-    Public Sub ADownloadThatFailsSaysWhy()
+    Public Sub ADownloadThatFailsSaysWhyAndCloses()
         Dim Folder As String = NewFolder()
         Dim Index As ServerCrafter.frmIndex = StartIndex(Folder)
         Index.URL = "http://updates.example/ServerCrafter/missing.jar"
@@ -34,7 +34,19 @@ Public Class DownloadTests
 
         Assert.StartsWith("An error has occurred during download: ", Assert.Single(Said))
         Assert.Contains("404", Said(0))
-        Assert.False(Index.frmDownloaderClosed)
+        Assert.True(Index.frmDownloaderClosed)
+
+        ' A target file that can't be deleted: chattr +i makes it so even for root.
+        IO.File.WriteAllText(Index.Filename, "")
+        Process.Start("chattr", "+i """ & Index.Filename & """").WaitForExit()
+        Try
+            Said = Answer(AddressOf ServerCrafter.My.Forms.frmDownloader.Download, "OK")
+        Finally
+            Process.Start("chattr", "-i """ & Index.Filename & """").WaitForExit()
+        End Try
+
+        Assert.StartsWith("Error: ", Assert.Single(Said))
+        Assert.True(Index.frmDownloaderClosed)
     End Sub
 
     <Fact>
