@@ -110,7 +110,7 @@ Public Class frmIndex
                     BatchWrite.Write("pause")
                     BatchWrite.WriteLine("")
                     BatchWrite.Close()
-                    Process.Start(BatchFileName)
+                    Process.Start(New ProcessStartInfo(BatchFileName) With {.WorkingDirectory = txtServerLocation.Text})
                     Dim ServerProcess As New Process
                 Case "Jar"
                     If Not File.Exists(txtServerLocation.Text & "\" & ServerJar) Then
@@ -131,7 +131,7 @@ Public Class frmIndex
                     sw.Write("pause")
                     sw.WriteLine("")
                     sw.Close()
-                    Process.Start(BatchFile)
+                    Process.Start(New ProcessStartInfo(BatchFile) With {.WorkingDirectory = txtServerLocation.Text})
                 Case "Bukkit"
                     If Not File.Exists(txtServerLocation.Text & "\" & ServerJar) Then
                         DownloadServer("Bukkit")
@@ -153,7 +153,7 @@ Public Class frmIndex
                     sw.Write("pause")
                     sw.WriteLine("")
                     sw.Close()
-                    Process.Start(BatchFile)
+                    Process.Start(New ProcessStartInfo(BatchFile) With {.WorkingDirectory = txtServerLocation.Text})
             End Select
         End If
     End Sub
@@ -188,9 +188,9 @@ Public Class frmIndex
         Dim GameModeInt As Integer
         Select Case cmbGameMode.Text
             Case "Survival"
-                GameModeInt = 1
+                GameModeInt = 0
             Case "Creative"
-                GameModeInt = 2
+                GameModeInt = 1
         End Select
         Dim DifficultyInt As Integer
         Select Case cmbDifficulty.Text

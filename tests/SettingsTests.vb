@@ -84,7 +84,7 @@ Public Class SettingsTests
 
         Dim Lines As String() = IO.File.ReadAllLines(IO.Path.Combine(Folder, "server.properties"))
         Assert.Equal("#Minecraft server properties", Lines(0))
-        Assert.Equal({"level-name=Valley", "gamemode=2", "difficulty=3", "allow-nether=False", "view-distance=10",
+        Assert.Equal({"level-name=Valley", "gamemode=1", "difficulty=3", "allow-nether=False", "view-distance=10",
                       "spawn-monsters=False", "online-mode=False", "spawn-animals=False", "max-players=20",
                       "server-ip=10.0.0.1", "pvp=True", "level-seed=", "server-port=25565", "allow-flight=False",
                       "enable-rcon=True", "rcon.password=secret", "rcon.port=25575", "enable-query=False"}, Lines.Skip(2))
