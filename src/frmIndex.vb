@@ -95,7 +95,7 @@ Public Class frmIndex
             End If
             Select Case cmbServerType.Text
                 Case "Exe"
-                    If Not File.Exists((txtServerLocation.Text) & "\" & ServerJar) Then
+                    If Not File.Exists(txtServerLocation.Text & "\" & ServerJar) Then
                         DownloadServer("Exe")
                     End If
                     BatchFileName = txtServerLocation.Text & "\runbexeerver.bat"
@@ -111,7 +111,6 @@ Public Class frmIndex
                     BatchWrite.WriteLine("")
                     BatchWrite.Close()
                     Process.Start(New ProcessStartInfo(BatchFileName) With {.WorkingDirectory = txtServerLocation.Text})
-                    Dim ServerProcess As New Process
                 Case "Jar"
                     If Not File.Exists(txtServerLocation.Text & "\" & ServerJar) Then
                         DownloadServer("Jar")
@@ -137,7 +136,6 @@ Public Class frmIndex
                         DownloadServer("Bukkit")
                     End If
 
-                    Dim ServerProcess As New Process
                     Dim BatchFile As String = txtServerLocation.Text & "\runbbukkitbatchserver.bat"
                     If Not File.Exists(BatchFile) Then
                         File.Create(BatchFile).Dispose()
@@ -244,13 +242,13 @@ Public Class frmIndex
         If cbxEnableRcon.Checked Then
             sw.Write("rcon.password=" & Trim(txtRconPassword.Text))
             sw.WriteLine("")
-            sw.Write("rcon.port=" & Trim((nudRconPort.Value.ToString)))
+            sw.Write("rcon.port=" & Trim(nudRconPort.Value.ToString))
             sw.WriteLine("")
         End If
-        sw.Write("enable-query=" & cbxEnableQuery.Checked.ToString.ToString)
+        sw.Write("enable-query=" & cbxEnableQuery.Checked.ToString)
         sw.WriteLine("")
         If cbxEnableQuery.Checked Then
-            sw.Write("debug=" & cbxDebug.Checked.ToString.ToString)
+            sw.Write("debug=" & cbxDebug.Checked.ToString)
             sw.WriteLine("")
             sw.Write("query.port=" & nudQueryPort.Value.ToString)
             sw.WriteLine("")
