@@ -1,4 +1,4 @@
-' Jobs 6 and 7, the server download, and job 13, Check For Updates, against the stand-in sites.
+' The server download and Check For Updates, against the stand-in sites.
 Public Class DownloadTests
     Private Shared ReadOnly VersionText As String = IO.Path.Combine("updates.example", "ServerCrafter", "Update Info", "Tool Update.txt")
 

@@ -1,4 +1,4 @@
-' Job 10: the Player Settings tab and its four files.
+' The Player Settings tab and its four files.
 Public Class PlayerTests
     <Fact>
     Public Sub AddRemoveAndClearWriteTheFilesThatRefreshReadsBack()

@@ -1,4 +1,4 @@
-' Jobs 2 to 6: the Settings tab, Save and Run.
+' The Settings tab, Save and Run.
 Public Class SettingsTests
     <Fact>
     Public Sub PlusAddsTypedTextOnceAndMinusRemovesIt()

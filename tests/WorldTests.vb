@@ -1,4 +1,4 @@
-' Job 8, the World Copier, and job 9, Import World.
+' The World Copier and Import World.
 Public Class WorldTests
     Private Shared Function NewWorld(ByVal Parent As String, ByVal Name As String) As String
         Dim World As String = IO.Path.Combine(Parent, Name)
